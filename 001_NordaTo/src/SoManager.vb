@@ -1,6 +1,5 @@
 Imports System.Windows.Forms
 Imports System.EventArgs
-Imports System.EventHandler
 Imports System.IO
 
 ''' <summary>
