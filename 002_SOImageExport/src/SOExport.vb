@@ -187,7 +187,9 @@ Public Class SOExport
                         Dim d As String = System.Environment.GetEnvironmentVariable("Temp")
                         ' The rendered bitmap replaces the exported file in the chosen format, so
                         ' any later stamp or peer band is drawn on top of the annotations.
-                        theBMP.Save(aPath, fileFormat)
+                        Using fs As New IO.FileStream(aPath, IO.FileMode.Create)
+                            theBMP.Save(fs, fileFormat)
+                        End Using
 
                         theDoc = Nothing
                         theBMP.Dispose()

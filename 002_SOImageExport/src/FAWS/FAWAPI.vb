@@ -8,6 +8,121 @@ Namespace FAWS
     Partial Public Class FAWAPI
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
+        Private AccountLoginOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private AppendChunkOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ConvertDocToPDFStatusOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ConvertImageToPDFOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private CopyItemsOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private CreateFolderOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private CutItemsOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private DeleteItemsOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private DownloadFileOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private FileShareAppendCommentOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private FileShareDownloadFilesOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private FileShareGetHeaderInfoOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private FileShareGetItemsOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private FileShareItemThumbnailOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private GroupShareGetFoldersFullControlOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private IndexedItemPropertiesOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemAdvancedPropertiesOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemCommentAddOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemCommentRemoveOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemCommentUpdateOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemCommentsListOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemDescriptionOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemImageOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemPropertiesOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ItemThumbnailOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ListItemsOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ListUserVolumesOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private LoginOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private LogoutOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private PasteOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private RenameItemOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private RequestDocIndexingOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private UploadFileOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private ViewFileOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Public Event AccountLoginCompleted As AccountLoginCompletedEventHandler
+        
+        Public Event AppendChunkCompleted As AppendChunkCompletedEventHandler
+        
+        Public Event CopyItemsCompleted As CopyItemsCompletedEventHandler
+        
+        Public Event CreateFolderCompleted As CreateFolderCompletedEventHandler
+        
+        Public Event CutItemsCompleted As CutItemsCompletedEventHandler
+        
+        Public Event DeleteItemsCompleted As DeleteItemsCompletedEventHandler
+        
+        Public Event DownloadFileCompleted As DownloadFileCompletedEventHandler
+        
+        Public Event IndexedItemPropertiesCompleted As IndexedItemPropertiesCompletedEventHandler
+        
+        Public Event ItemAdvancedPropertiesCompleted As ItemAdvancedPropertiesCompletedEventHandler
+        
+        Public Event ItemImageCompleted As ItemImageCompletedEventHandler
+        
+        Public Event ItemPropertiesCompleted As ItemPropertiesCompletedEventHandler
+        
+        Public Event ItemThumbnailCompleted As ItemThumbnailCompletedEventHandler
+        
+        Public Event ListItemsCompleted As ListItemsCompletedEventHandler
+        
+        Public Event ListUserVolumesCompleted As ListUserVolumesCompletedEventHandler
+        
+        Public Event LoginCompleted As LoginCompletedEventHandler
+        
+        Public Event LogoutCompleted As LogoutCompletedEventHandler
+        
+        Public Event PasteCompleted As PasteCompletedEventHandler
+        
+        Public Event RenameItemCompleted As RenameItemCompletedEventHandler
+        
+        Public Event RequestDocIndexingCompleted As RequestDocIndexingCompletedEventHandler
+        
+        Public Event UploadFileCompleted As UploadFileCompletedEventHandler
+        
+        Public Event ViewFileCompleted As ViewFileCompletedEventHandler
+        
+        Public Sub New()
+            MyBase.New
+            Me.Url = Global.SOImageExport.My.MySettings.Default.SOImageExport_FAWS_FAWAPI
+        End Sub
+        
         Public Event FilePropertiesCompleted As FilePropertiesCompletedEventHandler
         
         Public Event ConvertImageCompleted As ConvertImageCompletedEventHandler

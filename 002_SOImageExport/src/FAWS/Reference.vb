@@ -23,7 +23,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ConvertImageStatusResult
+    Partial Public Class ConvertImageStatusResult
         
         ''' <summary>
         ''' Stays Nothing when the reply has no ErrorMessage element, because XmlSerializer only
@@ -40,6 +40,8 @@ Namespace FAWS
         ''' <summary>
         ''' XmlSerializer needs this public getter and setter pair to read and write the element.
         ''' The setter does no checking, so Nothing and empty strings are stored as given.
+        ''' ErrorMessage is Nothing when the element is absent and may be an empty string when it is
+        ''' present. String.IsNullOrEmpty treats both as no message.
         ''' </summary>
         Public Property ErrorMessage() As String
             Get
@@ -73,7 +75,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ConvertImageResult
+    Partial Public Class ConvertImageResult
         
         Private errorMessageField As String
         
@@ -115,7 +117,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class FilePropertiesResult
+    Partial Public Class FilePropertiesResult
         
         ''' <summary>
         ''' FileExists is a Short, not a Boolean, so the service sends a numeric code. With Option
@@ -208,7 +210,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ElinkDetails
+    Partial Public Class ElinkDetails
         
         ''' <summary>
         ''' The backing field for URL. Its casing comes from lower-casing the first letter of the
@@ -250,7 +252,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class SendElinkListResult
+    Partial Public Class SendElinkListResult
         
         Private errorMessageField As String
         
@@ -310,7 +312,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class GroupShareAddResult
+    Partial Public Class GroupShareAddResult
         
         Private errorMessageField As String
         
@@ -347,7 +349,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class UserAddResult
+    Partial Public Class UserAddResult
         
         Private errorMessageField As String
         
@@ -385,7 +387,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class GetClientAppInfoResult
+    Partial Public Class GetClientAppInfoResult
         
         Private errorMessageField As String
         
@@ -452,7 +454,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class GetDropBoxDefaultsResult
+    Partial Public Class GetDropBoxDefaultsResult
         
         Private errorMessageField As String
         
@@ -603,7 +605,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class GetELinkDefaultsResult
+    Partial Public Class GetELinkDefaultsResult
         
         Private errorMessageField As String
         
@@ -795,7 +797,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ClientGetUploadPathResult
+    Partial Public Class ClientGetUploadPathResult
         
         Private errorMessageField As String
         
@@ -833,7 +835,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ClientGetAddInVersionResult
+    Partial Public Class ClientGetAddInVersionResult
         
         Private errorMessageField As String
         
@@ -882,7 +884,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ElinkURL
+    Partial Public Class ElinkURL
         
         Private uRLField As String
         
@@ -905,7 +907,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class SendElinkResult
+    Partial Public Class SendElinkResult
         
         Private errorMessageField As String
         
@@ -958,7 +960,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ItemDetails
+    Partial Public Class ItemDetails
         
         ''' <summary>
         ''' Type is free text; nothing here limits which kinds of item it may name.
@@ -995,7 +997,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class DocIndexingResult
+    Partial Public Class DocIndexingResult
         
         Private errorMessageField As String
         
@@ -1033,7 +1035,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ItemToIndex
+    Partial Public Class ItemToIndex
         
         Private pathField As String
         
@@ -1056,7 +1058,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class IndexedItemPropertiesResult
+    Partial Public Class IndexedItemPropertiesResult
         
         Private errorMessageField As String
         
@@ -1108,7 +1110,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ItemImageResult
+    Partial Public Class ItemImageResult
         
         Private errorMessageField As String
         
@@ -1130,6 +1132,11 @@ Namespace FAWS
         ''' <summary>
         ''' base64Binary makes the serializer read the element's text as base64 and decode it into
         ''' bytes. For example, "AQID" becomes the three bytes 1, 2 and 3; writing reverses this.
+        ''' XmlElementAttribute with DataType base64Binary makes XmlSerializer carry these bytes as
+        ''' base64 text. Every 3 bytes become 4 characters, so a 300,000 byte image arrives as
+        ''' 400,000 characters, and the whole array is held in memory at once. A Nothing value
+        ''' writes no element, and an absent element reads back as Nothing rather than an empty
+        ''' array.
         ''' </summary>
         <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")>  _
         Public Property ImageStream() As Byte()
@@ -1153,7 +1160,7 @@ Namespace FAWS
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/"),  _
      System.Xml.Serialization.XmlIncludeAttribute(GetType(ItemAdvPropertiesResult))>  _
-    Public Class ItemPropertiesResult
+    Partial Public Class ItemPropertiesResult
         
         Private errorMessageField As String
         
@@ -1232,7 +1239,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ItemAdvPropertiesResult
+    Partial Public Class ItemAdvPropertiesResult
         Inherits ItemPropertiesResult
         
         ''' <summary>
@@ -1296,7 +1303,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class AppendChunkResult
+    Partial Public Class AppendChunkResult
         
         Private errorMessageField As String
         
@@ -1332,7 +1339,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class UploadFileResult
+    Partial Public Class UploadFileResult
         
         Private errorMessageField As String
         
@@ -1368,7 +1375,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class PasteResult
+    Partial Public Class PasteResult
         
         Private errorMessageField As String
         
@@ -1402,7 +1409,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class CopyItemsResult
+    Partial Public Class CopyItemsResult
         
         Private errorMessageField As String
         
@@ -1436,7 +1443,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ItemToCopy
+    Partial Public Class ItemToCopy
         
         Private typeField As String
         
@@ -1469,7 +1476,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class CutItemsResult
+    Partial Public Class CutItemsResult
         
         Private errorMessageField As String
         
@@ -1502,7 +1509,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ItemToCut
+    Partial Public Class ItemToCut
         
         Private typeField As String
         
@@ -1535,7 +1542,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class CreateFolderResult
+    Partial Public Class CreateFolderResult
         
         Private errorMessageField As String
         
@@ -1569,7 +1576,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class DeleteItemsResult
+    Partial Public Class DeleteItemsResult
         
         Private errorMessageField As String
         
@@ -1603,7 +1610,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class ItemToDelete
+    Partial Public Class ItemToDelete
         
         Private typeField As String
         
@@ -1637,7 +1644,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class DownloadFileResult
+    Partial Public Class DownloadFileResult
         
         Private errorMessageField As String
         
@@ -1673,7 +1680,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class RenameItemResult
+    Partial Public Class RenameItemResult
         
         Private errorMessageField As String
         
@@ -1707,7 +1714,7 @@ Namespace FAWS
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://api.filesanywhere.com/")>  _
-    Public Class Item
+    Partial Public Class Item
         
         ''' <summary>
         ''' Type is text, so folders and files are told apart by comparing this string with the
