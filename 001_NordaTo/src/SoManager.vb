@@ -90,8 +90,8 @@ Public Class SoManager
     ' The supported actions are Open, Print and New
     ' Return False to stop the action from being performed
     Public Function DoAction(ByVal doc As Object, ByVal action As String, ByVal params As String) As Boolean
-        Dim ts As Object
-        Dim ImgThread As Threading.Thread
+        Dim ts As New ThreadStuff
+        Dim ImgThread As New Threading.Thread(AddressOf ts.doWork)
         Debug.Write("Action " & action & vbCrLf)
         ' Action names are compared case-sensitively. Unknown actions return True.
         Select Case action

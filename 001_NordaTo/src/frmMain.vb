@@ -133,6 +133,7 @@ Public Class frmMain
             reloadWatcher()
             tMain.Enabled = True
             tMain.Start()
+            Timer1.Start()
             Me.Hide()
         Catch ex
             MsgBox(ex.ToString)

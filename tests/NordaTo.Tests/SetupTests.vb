@@ -1,14 +1,11 @@
-Imports Microsoft.Win32
-
 Public Class SetupTests
-    ' N4: a folder added through the browser is saved by Save and listed again by the next load;
+    ' N4: a folder added through the browser is saved by Save and listed again by the next start;
     ' adding it a second time is refused.
     <Fact>
     Public Sub SavedFolderListIsReadBackAndDuplicateRefused()
-        Dim dir As String = Host.TempDir()
-        Dim watched As String = Directory.CreateDirectory(Path.Combine(dir, "watched")).FullName
-        Dim f As NordaTo.frmMain = Host.OpenForm(dir)
-        f.FBD.SelectedPath = watched
+        Dim host As New Host
+        Dim f As NordaTo.frmMain = host.OpenUtility()
+        f.FBD.SelectedPath = host.Watched
         Using driver As New ModalDriver
             f.btnAdd.PerformClick()
             Assert.True(f.btnSave.Enabled)
@@ -17,10 +14,10 @@ Public Class SetupTests
         End Using
         f.btnSave.PerformClick()
         Assert.False(f.btnSave.Enabled)
-        Host.CloseForm(f)
+        Host.CloseUtility(f)
 
-        f = Host.OpenForm(dir)
-        Assert.Equal({watched}, f.lvFolder.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
-        Host.CloseForm(f)
+        f = host.OpenUtility()
+        Assert.Equal({host.Watched}, f.lvFolder.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        Host.CloseUtility(f)
     End Sub
 End Class
