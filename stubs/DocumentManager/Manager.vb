@@ -14,11 +14,12 @@ Public Class Application
         Using fs As New FileStream(Path.Combine(dataFolder, "manager.xml"), FileMode.Open, FileAccess.Read)
             app = New XmlSerializer(GetType(Application)).Deserialize(fs)
         End Using
-        app.DataFolder = dataFolder
+        app.DataFolder = Path.GetFullPath(dataFolder)
         For Each f As Folder In app.AllFolders.Folders
             f.App = app
             f.IsOpen = (f.Fld_id = app.AllFolders.OpenFolder)
             f.Documents.Folder = f
+            Directory.CreateDirectory(f.StoragePath)
             For Each d As Document In f.Documents.Items
                 d.Folder = f
             Next
@@ -86,7 +87,7 @@ Public Class Folder
     ' The folder's own storage folder, ending in a separator.
     Friend ReadOnly Property StoragePath() As String
         Get
-            Return Directory.CreateDirectory(Path.Combine(App.DataFolder, Fld_id)).FullName & Path.DirectorySeparatorChar
+            Return Path.Combine(App.DataFolder, Fld_id) & Path.DirectorySeparatorChar
         End Get
     End Property
 End Class
