@@ -104,7 +104,7 @@ Public Class SOExport
                 ' Picks the first free name: "Desc.jpg", then "Desc(1).jpg", "Desc(2).jpg" and so
                 ' on. UseId = 1 names the file by description; any other value names it by visible
                 ' ID. FullPath and subFolderPath both end in "\", so plain concatenation forms the
-                ' path.
+                ' path. With TIFF the names tested end in ".Tif" instead: "Desc.Tif", "Desc(1).Tif".
                 Do
                     If UseId = 1 Then
                         sPath = Descript & eid & ".jpg"
@@ -117,7 +117,7 @@ Public Class SOExport
                     End If
                     eidInt += 1
                     eid = String.Format("({0})", eidInt)
-                Loop While IO.File.Exists(aPath)
+                Loop While IO.File.Exists(If(theForm.rbJPEG.Checked, aPath, IO.Path.ChangeExtension(aPath, "Tif")))
 
                 Dim b As Boolean = False
                 Dim fileFormat As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Jpeg

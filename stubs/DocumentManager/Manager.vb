@@ -168,7 +168,8 @@ Public Class Document
         yErr = 0
     End Sub
 
-    ' Writes the stored picture as JPEG; False when it can't be read as a picture.
+    ' Writes the stored picture as JPEG; False when it can't be read as a picture. The picture is
+    ' drawn onto a 24-bit bitmap first, as Mono can't write an indexed (e.g. greyscale) one as TIFF.
     Public Function ExportImg(ByVal target As String) As Boolean
         Return Export(target, ImageFormat.Jpeg, Nothing)
     End Function
@@ -180,12 +181,20 @@ Public Class Document
     End Function
 
     Private Function Export(ByVal target As String, ByVal format As ImageFormat, ByVal params As EncoderParameters) As Boolean
+        Dim opened As Boolean = False
         Try
-            Using source As New FileStream(AbsLocation, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(source), fs As New FileStream(target, FileMode.Create)
-                img.Save(fs, Array.Find(ImageCodecInfo.GetImageEncoders(), Function(c) c.FormatID = format.Guid), params)
+            Using source As New FileStream(AbsLocation, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(source), bmp As New Bitmap(img.Width, img.Height, PixelFormat.Format24bppRgb)
+                Using g As Graphics = Graphics.FromImage(bmp)
+                    g.DrawImage(img, 0, 0, img.Width, img.Height)
+                End Using
+                Using fs As New FileStream(target, FileMode.Create)
+                    opened = True
+                    bmp.Save(fs, Array.Find(ImageCodecInfo.GetImageEncoders(), Function(c) c.FormatID = format.Guid), params)
+                End Using
             End Using
             Return True
         Catch ex As Exception
+            If opened Then File.Delete(target)
             Console.Error.WriteLine("Export of document " & doc_id & " failed: " & ex.Message)
             Return False
         End Try

@@ -55,6 +55,28 @@ Public Class ExportTests
         End Using
     End Sub
 
+    ' E3: as TIFF, a taken "Left eye.Tif" gives the next picture "Left eye(1).Tif"; a greyscale
+    ' picture is written too, with no error logged or shown.
+    <Fact>
+    Public Sub TiffExportKeepsSameNamedPicturesAndGreyscale()
+        Dim host As New Host
+        Dim form As SOImageExport.frmOption = host.Options()
+        form.rbTIFF.Checked = True
+        Using driver As New ModalDriver
+            host.Export(form, {"101", "102"})
+            Assert.Empty(driver.Seen)
+        End Using
+        Assert.Equal({"V1001 S123/Left eye(1).Tif", "V1001 S123/Left eye.Tif", "V1001 S123/Notes.txt", "V1001 S123/Referral letter.doc", "V1001 S123/Video Clip.avi", "V1002 S456/Report.pdf", "V1002 S456/Scan.Tif"}, host.Exported())
+        Dim widths As New List(Of Integer)
+        For Each name As String In {"V1001 S123/Left eye.Tif", "V1001 S123/Left eye(1).Tif", "V1002 S456/Scan.Tif"}
+            Using tif As Bitmap = Picture(Path.Combine(host.Out, name))
+                widths.Add(tif.Width)
+            End Using
+        Next
+        Assert.Equal({320, 200, 240}, widths)
+        Assert.DoesNotContain("""Message""", host.Log())
+    End Sub
+
     ' E4: the extension chain: the description's own, the stored file's, a three-letter Source,
     ' then VIDEO's; "images only" leaves them out.
     <Fact>
