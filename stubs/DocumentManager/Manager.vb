@@ -168,8 +168,7 @@ Public Class Document
         yErr = 0
     End Sub
 
-    ' Writes the stored picture as JPEG; False when it can't be read as a picture. The picture is
-    ' drawn onto a 24-bit bitmap first, as Mono can't write an indexed (e.g. greyscale) one as TIFF.
+    ' Writes the stored picture as JPEG; False when it can't be read as a picture.
     Public Function ExportImg(ByVal target As String) As Boolean
         Return Export(target, ImageFormat.Jpeg, Nothing)
     End Function
@@ -180,6 +179,8 @@ Public Class Document
         Return Export(target, ImageFormat.Tiff, params)
     End Function
 
+    ' The picture is drawn onto a 24-bit bitmap first, as Mono can't write an indexed (e.g.
+    ' greyscale) one as TIFF; a target file that fails to be written is removed.
     Private Function Export(ByVal target As String, ByVal format As ImageFormat, ByVal params As EncoderParameters) As Boolean
         Dim opened As Boolean = False
         Try
