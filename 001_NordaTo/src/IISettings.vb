@@ -19,8 +19,8 @@ Public Class IISettings
         Dim keyValue As Match
         Dim exp As String
         ' The key is used as a regular expression, so characters such as . or [ in it act as
-        ' pattern syntax. The first match anywhere in the file wins, and sections are ignored.
-        exp = key & "=.*"
+        ' pattern syntax. The first line that starts with the key wins, and sections are ignored.
+        exp = "(?m)^" & key & "=.*"
         Dim reg As New Regex(exp)
         keyValue = reg.Match(iniData)
         If (keyValue.Success) Then
@@ -34,12 +34,12 @@ Public Class IISettings
     Public Sub saveValue(ByVal key As String, ByVal value As String)
         Dim iniData = IO.File.ReadAllText(_fileLocation)
         Dim keyValue As Match
-        Dim exp = key & "=.*"
+        Dim exp = "(?m)^" & key & "=.*"
         Dim reg As New Regex(exp)
         keyValue = reg.Match(iniData)
         If (keyValue.Success) Then
             'key already exists replace value
-            iniData = iniData.replace(keyValue.Value, key & "=" & value)
+            iniData = iniData.Remove(keyValue.Index, keyValue.Length).Insert(keyValue.Index, key & "=" & value)
         Else
             'key doesn't exist, append
             If iniData <> "" AndAlso Not iniData.EndsWith(vbLf) Then

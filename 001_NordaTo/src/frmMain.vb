@@ -470,7 +470,7 @@ Public Class frmMain
             ' 8CA5.
             Do
                 dtToday = Now()
-                timeStamp = Format(dtToday, "yymmdd")
+                timeStamp = Format(dtToday, "yyMMdd")
                 strNewSummFileName = Hex(timeStamp) & Hex(Replace(DateAndTime.Timer, ".", ""))
                 strFileSpec = (newDoc.abslocation & strNewSummFileName)
                 If File.Exists(strFileSpec) = False Then Exit Do
@@ -499,6 +499,8 @@ Public Class frmMain
 
                         'update record
                         newDoc.Flush()
+                    Else
+                        Return False
                     End If
 
                 Case "Other"

@@ -50,6 +50,7 @@ Public Sub Main()
             reg.Close()
             End
         End If
+        reg.Close()
     Catch ex As Exception
     End Try
     Try

@@ -56,6 +56,23 @@ Public Class ImportTests
         Host.CloseUtility(f)
     End Sub
 
+    ' N5: a picture whose stamped copy can't be saved stays in the watched folder.
+    <Fact>
+    Public Sub PictureKeptWhenItsCopyCannotBeSaved()
+        Dim host As New Host
+        host.SaveFolderList(host.Watched)
+        Dim f As NordaTo.frmMain = host.OpenUtility()
+        Directory.Delete(Path.GetDirectoryName(host.App.AllFolders.Folder.Documents.Items(0).AbsLocation), True)
+        Dim picture As String = Path.Combine(host.Watched, "photo.jpg")
+        Using driver As New ModalDriver, bmp As New Bitmap(40, 30)
+            bmp.Save(picture, Imaging.ImageFormat.Jpeg)
+            Assert.True(Sample.PumpUntil(Function() driver.Seen.Count > 0, 20))
+            Sample.PumpUntil(Function() False, 4)
+            Assert.True(File.Exists(picture))
+            Host.CloseUtility(f)
+        End Using
+    End Sub
+
     ' N6: .mov becomes VIDEO without extension, .cr2 RAW, anything else Other with its name; .tmp
     ' is left alone.
     <Fact>

@@ -28,6 +28,11 @@ Public Class RuleTests
         Assert.Equal({"StampContent=7", "AutoLaunchIImport=True"}, IO.File.ReadAllLines(file))
         IO.File.WriteAllText(file, "DefaultSaveQuality=20" & vbCrLf & "X=1")
         Assert.Equal("20", settings.getValue("DefaultSaveQuality", "-3"))
+        ' A key that ends another key's name reads and replaces only its own line.
+        IO.File.WriteAllText(file, "NoStampContent=1" & vbCrLf & "StampContent=2")
+        Assert.Equal("2", settings.getValue("StampContent", "15"))
+        settings.saveValue("StampContent", "4")
+        Assert.Equal({"NoStampContent=1", "StampContent=4"}, IO.File.ReadAllLines(file))
     End Sub
 
     ' ReadFolderList follows href references, keeps xsi:null items as Nothing and stops at _size.
