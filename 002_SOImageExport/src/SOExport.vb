@@ -198,7 +198,7 @@ Public Class SOExport
                     ' Peer review draws only the blank band; no ID, SID, name, date or site text
                     ' is added.
                     If PeerRev = True Then
-                        Peer(aPath, isUncompressedTif)
+                        If Peer(aPath, isUncompressedTif) <> 0 Then Throw New ApplicationException("The band could not be blanked.")
                     Else
                         ' Every part after the first is prefixed with a space, so the title starts
                         ' with a space when the ID box is unchecked. With every box unchecked the
@@ -224,7 +224,7 @@ Public Class SOExport
                             sPathTitle = sPathTitle + " " + Document.Src_ste_nm
                         End If
                         If sPathTitle <> "" Then
-                            doClinicalTrial(aPath, isUncompressedTif, sPathTitle)
+                            If doClinicalTrial(aPath, isUncompressedTif, sPathTitle) <> 0 Then Throw New ApplicationException("The image could not be stamped.")
 
                         End If
                     End If
@@ -327,13 +327,13 @@ Public Class SOExport
                     ' characters, the stored file's extension, a three-letter Source, the
                     ' extension of Location, and then a fixed one for VIDEO or REPORTPP. If every
                     ' step fails, nothing is copied and no error is logged, though the document is
-                    ' already in the log.
+                    ' already in the log. The description is made a safe file name first.
+                    Descript = fixName(Descript)
                     Dim exts As String = Descript
                     ' Like ".***" holds when the fourth-to-last character is ".", and the
                     ' description is then used as the whole file name. A description under four
-                    ' characters makes Substring throw; the caller logs this, and it ends this
-                    ' document before the later fallbacks run.
-                    If exts.Substring(exts.Length - 4, 4) Like ".***" Then
+                    ' characters goes on to the later fallbacks.
+                    If exts.Length >= 4 AndAlso exts.Substring(exts.Length - 4, 4) Like ".***" Then
                         extension = exts.Substring(exts.Length - 4, 4)
                         If UseId = 1 Then
                             aPath = FullPath & subFolderPath & "\" & exts
@@ -383,9 +383,9 @@ Public Class SOExport
                                 extension = fi.Extension
                                 extension = extension.TrimStart(".")
                                 If UseId = 1 Then
-                                    aPath = FullPath & subFolderPath & "\" & Descript & extension
+                                    aPath = FullPath & subFolderPath & "\" & Descript & "." & extension
                                 Else
-                                    aPath = FullPath & subFolderPath & "\" & VisibleID & extension
+                                    aPath = FullPath & subFolderPath & "\" & VisibleID & "." & extension
                                 End If
                                 copyFile(absScriptPath, aPath)
                                 copied = True
@@ -442,9 +442,9 @@ Public Class SOExport
                             split = aPath.Split("\")
                             Dim WebPath As String
                             If theForm.aSpecialty = "" Then
-                                WebPath = "\" + theForm.UserName + "\" + Folder.Src_ste_nm + " (" + SiteCode + ")" + "\" + Folder.Descript + " (" + Folder.Visible_id + ")" + "\" + split(split.Length - 1)
+                                WebPath = "\" + theForm.UserName + "\" + Folder.Src_ste_nm + " (" + SiteCode + ")" + "\" + If(theForm.cbPeer.Checked, "Anonymous", Folder.Descript) + " (" + Folder.Visible_id + ")" + "\" + split(split.Length - 1)
                             Else
-                                WebPath = "\" + theForm.UserName + "\" + theForm.aSpecialty + "\" + Folder.Src_ste_nm + " (" + SiteCode + ")" + "\" + Folder.Descript + " (" + Folder.Visible_id + ")" + "\" + split(split.Length - 1)
+                                WebPath = "\" + theForm.UserName + "\" + theForm.aSpecialty + "\" + Folder.Src_ste_nm + " (" + SiteCode + ")" + "\" + If(theForm.cbPeer.Checked, "Anonymous", Folder.Descript) + " (" + Folder.Visible_id + ")" + "\" + split(split.Length - 1)
                             End If
                             If VerifyDirectory(theForm, WebPath) Then
                                 UploadFile(theForm, aPath, WebPath)
@@ -833,6 +833,7 @@ Public Class SOExport
             TotalSize = TotalSize + ByteCount
             If aAppendChunkResult.ChunkAppended = False Or aAppendChunkResult.ErrorMessage <> "" Then
                 MsgBox(aAppendChunkResult.ErrorMessage)
+                LctlFileStream.Close()
                 Exit Sub
             End If
             ByteCount = LctlFileStream.Read(DataBuffer, 0, DataBuffer.Length)
@@ -867,6 +868,7 @@ Public Class SOExport
 
             End If
         Else
+            FileStreamObj.Close()
             MsgBox("Error: File error")
         End If
     End Sub
@@ -875,7 +877,7 @@ Public Class SOExport
     ''' Fills a 20-pixel band across the top in light grey, writes StampTitle in it and saves over
     ''' ImgPath. The font size follows the image width: over 520 px gives 12, 161 to 520 px gives 9,
     ''' and 160 px or less gives 5. Returns 0 on success and 1 after showing the exception;
-    ''' doExportImage ignores the result.
+    ''' doExportImage then logs the document's error and uploads nothing.
     ''' </summary>
     Public Function doClinicalTrial(ByVal ImgPath As String, ByVal imageFormat As String, ByVal StampTitle As String)
         Try
@@ -962,7 +964,7 @@ Public Class SOExport
     ''' <summary>
     ''' Loads ImgPath into the progress form's view, applies the annotation file at AnnotationPath,
     ''' and saves the result to TargetPath with the same save arguments as the JPEG branches.
-    ''' Returns 0 on success and -1 when loading or applying fails.
+    ''' Returns 0 on success and -1 when any step fails.
     ''' </summary>
     Public Function Annotation(ByVal MMX As Double, ByVal MMY As Double, ByVal ImgPath As String, ByVal AnnotationPath As String, ByVal TargetPath As String) As Short
         Try
@@ -996,6 +998,7 @@ Public Class SOExport
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
+        Return -1
     End Function
 
 

@@ -222,9 +222,10 @@ Public Class SoManager
                     If Not Completed Then
                         MsgBox("Authorization Failed For User: " & frmOption.UserName & vbCrLf & "To resolve this issue, please contact Northwind Medical Software Ltd.")
                     End If
-                    frmOption.Dispose()
                 End If
+                frmOption.Dispose()
             End If
+            attForm.Dispose()
 
         Catch ex As Exception
             ' Any exception whose text contains "Interop" is reported as missing Word Interop

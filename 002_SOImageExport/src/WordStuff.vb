@@ -11,18 +11,21 @@ Public Class WordStuff
     Public Function doWork(ByVal theNewFile)
 
         Dim WordApp As New Microsoft.Office.Interop.Word.Application
-        Dim WordDoc As New Microsoft.Office.Interop.Word.Document
+        Dim WordDoc As Microsoft.Office.Interop.Word.Document
         Dim FileName As String
         Dim bits() As String
 
 
-        WordDoc = WordApp.Documents.Open(theNewFile, PasswordDocument:="SOSPASSWORD", WritePasswordDocument:="SOSPASSWORDW")
-        With WordDoc
-            .SaveAs(theNewFile + "temp", Password:="", WritePassword:="")
-            .Close()
-        End With
-        WordDoc = Nothing
-        WordApp.Quit()
+        Try
+            WordDoc = WordApp.Documents.Open(theNewFile, PasswordDocument:="SOSPASSWORD", WritePasswordDocument:="SOSPASSWORDW")
+            With WordDoc
+                .SaveAs(theNewFile + "temp", Password:="", WritePassword:="")
+                .Close()
+            End With
+            WordDoc = Nothing
+        Finally
+            WordApp.Quit()
+        End Try
         WordApp = Nothing
         ' The original is deleted only after Word has quit, so the copy can take its name.
         System.IO.File.Delete(theNewFile)

@@ -88,6 +88,13 @@ Public Class ExportTests
         form.rbImagesOnly.Checked = True
         host.Export(form, {"102"})
         Assert.Equal({"V1002 S456(1)/Scan.jpg", "V1002 S456/Report.pdf", "V1002 S456/Scan.jpg"}, host.Exported())
+        ' A description that isn't a safe file name is made one.
+        host.App.AllFolders.Locate("101", 0).Documents.Items.Find(Function(d) d.Descript = "Notes").Descript = "Notes 1/2"
+        Using driver As New ModalDriver
+            host.Export(host.Options(), {"101"})
+            Assert.Empty(driver.Seen)
+        End Using
+        Assert.Contains("V1001 S123/Notes 1 2.txt", host.Exported())
     End Sub
 
     ' E5: the JSON log holds the settings, the patients and their documents.

@@ -71,6 +71,21 @@ Public Class WebTests
         share.Close()
     End Sub
 
+    ' Peer review: the other documents go up into the anonymous folder with the pictures.
+    <Fact>
+    Public Sub PeerReviewUploadsEverythingAnonymously()
+        Dim host As New Host
+        Dim form As SOImageExport.frmOption = WebOptions(host, "secret")
+        form.cbPeer.Checked = True
+        form.ConnectToFA()
+        Using driver As New ModalDriver
+            host.Export(form, {"102"})
+        End Using
+        Dim site As String = Path.Combine(Storage, "doc", "East Clinic (9)")
+        Assert.Equal({"Anonymous (1002)"}, Directory.GetDirectories(site).Select(Function(d) Path.GetFileName(d)).ToArray())
+        Assert.Equal({"Report.pdf", "Scan.jpg"}, Directory.GetFiles(Path.Combine(site, "Anonymous (1002)")).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f, StringComparer.Ordinal).ToArray())
+    End Sub
+
     ' A file of 20,000,000 bytes or more goes up in chunks and arrives whole.
     <Fact>
     Public Sub LargeFileArrivesWholeInChunks()
