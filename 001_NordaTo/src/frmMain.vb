@@ -23,7 +23,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If chkAutoLaunch.Checked = True Then
             Me.Visible = False
         End If
@@ -32,7 +32,6 @@ Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim LoadSucces As Boolean
         Dim fsReadXml As FileStream
-        Dim fmtrRead As SoapFormatter
         Dim strFolder As String
         Dim ex As Exception
 
@@ -86,8 +85,8 @@ Public Class frmMain
         Try
             'If the load on the registry failed try the app path
             If LoadSucces = False Then
-                'try it from the aPath
-                Dim iiSettings As IISettings = New IISettings(aPath & "imageImport.ini")
+                'try it from the settings folder
+                Dim iiSettings As IISettings = New IISettings(SettingsFolder & "imageImport.ini")
                 If iiSettings.getValue("AutoLaunchIImport", False).ToLower = "true" Then
                     chkAutoLaunch.Checked = True
                 Else
@@ -106,8 +105,8 @@ Public Class frmMain
         Try
             'Load the watch folders list
             Dim MyFoldersList As ArrayList = Nothing
-            If File.Exists(aPath & "ImageImportData.xml") Then
-                fsReadXml = New FileStream(aPath & "ImageImportData.xml", FileMode.Open)
+            If File.Exists(SettingsFolder & "ImageImportData.xml") Then
+                fsReadXml = New FileStream(SettingsFolder & "ImageImportData.xml", FileMode.Open)
                 'A FileStream is needed to read the SOAP document.
                 Try
                     'Read the folder names back out of the SOAP document.
@@ -195,7 +194,7 @@ Public Class frmMain
             Dim SubList As ArrayList = New ArrayList
             Dim de As DictionaryEntry
             Dim w As FileSystemWatcher
-            Dim x As Single
+            Dim x As Integer
 
             ' Keys are gathered first and removed in a second loop, because removing from a
             ' Hashtable while enumerating it throws.
@@ -276,7 +275,7 @@ Public Class frmMain
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' FileMode.Create replaces the whole saved list, which is read back by ReadFolderList on
         ' the next start.
-        Dim fs As FileStream = New FileStream(aPath & "ImageImportData.xml", FileMode.Create)
+        Dim fs As FileStream = New FileStream(SettingsFolder & "ImageImportData.xml", FileMode.Create)
         Dim ImportFolders As ArrayList = New ArrayList
         Dim strpath As ListViewItem
         For Each strpath In lvFolder.Items
@@ -362,8 +361,7 @@ Public Class frmMain
             End If
 
             If messages.Count > 0 Then
-                Dim m As soMessage, strControlId As String
-                Dim strId As String
+                Dim m As soMessage
                 Dim fs As FileStream
                 Dim f As Object
                 Dim Retval As Boolean
@@ -372,9 +370,7 @@ Public Class frmMain
                 ' another process fails the FileShare.None open and is not retried unless the
                 ' watcher raises another event for it.
                 m = messages.Dequeue
-                strId = m.ID
-                strControlId = strId
-                Select Case strControlId
+                Select Case m.ID
                     ' An "END" message shuts the utility down for good instead of hiding it.
                     Case "END"
                         bexit = True
@@ -440,7 +436,7 @@ Public Class frmMain
             Dim rio As LEADRasterIO
             Dim rop As LEADRasterProcess
             Dim newDoc As Object
-            Dim strNewSummFileName As String, strNewPicFileName As String
+            Dim strNewFileName As String
             Dim dtToday As Object, timeStamp As Long
             Dim ScaledWidth As Double, Title As String
             Dim strFileSpec As String
@@ -471,11 +467,10 @@ Public Class frmMain
             Do
                 dtToday = Now()
                 timeStamp = Format(dtToday, "yyMMdd")
-                strNewSummFileName = Hex(timeStamp) & Hex(Replace(DateAndTime.Timer, ".", ""))
-                strFileSpec = (newDoc.abslocation & strNewSummFileName)
+                strNewFileName = Hex(timeStamp) & Hex(Replace(DateAndTime.Timer, ".", ""))
+                strFileSpec = newDoc.abslocation & strNewFileName
                 If File.Exists(strFileSpec) = False Then Exit Do
             Loop
-            strNewPicFileName = (strNewSummFileName)
             Title = getTitle()
 
             Select Case Doctype
@@ -486,7 +481,7 @@ Public Class frmMain
                         newDoc.Descript = "Still Picture"
                         ' The main image is stored without an extension; only the thumbnail gets
                         ' ".SOT".
-                        newDoc.Location = strNewPicFileName
+                        newDoc.Location = strNewFileName
 
                         ' Width over height, so the thumbnail is 100 pixels wide: 1600x1200 gives
                         ' 1.333 and a 100x75 thumbnail.
@@ -513,7 +508,7 @@ Public Class frmMain
                         newDoc.Source = "Import Manager"
                         newDoc.Type = "VIDEO"
                         newDoc.Descript = "Video Clip"
-                        newDoc.Location = strNewPicFileName
+                        newDoc.Location = strNewFileName
 
                         'update record
                         fi = Nothing
@@ -524,7 +519,7 @@ Public Class frmMain
                         newDoc.Source = "Import Manager"
                         newDoc.Type = "RAW"
                         newDoc.Descript = fi.Name
-                        newDoc.Location = strNewPicFileName & fi.Extension.ToString
+                        newDoc.Location = strNewFileName & fi.Extension.ToString
 
                         'update record
                         fi = Nothing
@@ -535,15 +530,13 @@ Public Class frmMain
                         newDoc.Source = "Import Manager"
                         newDoc.Type = "Other"
                         newDoc.Descript = fi.Name
-                        newDoc.Location = strNewPicFileName & fi.Extension.ToString
+                        newDoc.Location = strNewFileName & fi.Extension.ToString
 
                         'update record
                         fi = Nothing
                         newDoc.flush()
                     End If
             End Select
-
-            NewDocPic = False
 
             NewDocPic = True
 
@@ -699,7 +692,7 @@ Public Class frmMain
 
         End Try
         'do ini file
-        Dim iiSettings As IISettings = New IISettings(aPath & "imageImport.ini")
+        Dim iiSettings As IISettings = New IISettings(SettingsFolder & "imageImport.ini")
         iiSettings.saveValue("AutoLaunchIImport", chkAutoLaunch.Checked.ToString)
 
     End Sub

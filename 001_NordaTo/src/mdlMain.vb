@@ -14,7 +14,7 @@ Public DefaultSaveFormat As String
 Public DefaultSaveQuality As String
 Public StampContent As Integer
 Public Done As String
-Public aPath As String
+Public SettingsFolder As String
 
 <STAThread()> _
 Public Sub StartDocument()
@@ -65,14 +65,14 @@ Public Sub Main()
         End If
         ' This gives the settings folder with its trailing backslash: "C:\App\settings.ini"
         ' becomes "C:\App\". The replace is case-sensitive.
-        aPath = settingsPath.Replace("settings.ini", "")
+        SettingsFolder = settingsPath.Replace("settings.ini", "")
         Dim ini As IniFile.IniFile
         ini = New IniFile.IniFile(settingsPath, False)
-        Dim l As ArrayList
-        l = ini.GetKeys("Locations")
+        Dim keys As ArrayList
+        keys = ini.GetKeys("Locations")
         ' Names are compared ignoring case. The last DocumentPath entry wins, and with none the
         ' default path stays.
-        For Each obj As Object In l
+        For Each obj As Object In keys
             If LCase(obj.Name) = LCase("DocumentPath") Then
                 DocumentLocation = obj.value
             End If

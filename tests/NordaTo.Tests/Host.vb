@@ -19,14 +19,14 @@ Public Class Host
         App = DocumentManager.Application.Load(DataDir)
         Environment.SetEnvironmentVariable("public", dir)
         NordaTo.mdlMain.Main()
-        Directory.CreateDirectory(NordaTo.mdlMain.aPath)
+        Directory.CreateDirectory(NordaTo.mdlMain.SettingsFolder)
         Manager = New NordaTo.SoManager
         Manager.SetCallback(Events, App)
     End Sub
 
     ' The watch-folder list as Save writes it.
     Public Sub SaveFolderList(ByVal ParamArray folders() As String)
-        Using fs As New FileStream(NordaTo.mdlMain.aPath & "ImageImportData.xml", FileMode.Create)
+        Using fs As New FileStream(NordaTo.mdlMain.SettingsFolder & "ImageImportData.xml", FileMode.Create)
             Call New SoapFormatter().Serialize(fs, New ArrayList(folders))
         End Using
     End Sub

@@ -9,7 +9,7 @@ Public Class ImportTests
     Public Sub StartReadsIniWhenRegistryFailsAndTheSavedList()
         Dim host As New Host
         host.SaveFolderList(host.Watched)
-        File.WriteAllText(NordaTo.mdlMain.aPath & "imageImport.ini", "DefaultSaveFormat=3" & vbCrLf & "DefaultSaveQuality=20" & vbCrLf & "StampContent=6" & vbCrLf & "AutoLaunchIImport=true")
+        File.WriteAllText(NordaTo.mdlMain.SettingsFolder & "imageImport.ini", "DefaultSaveFormat=3" & vbCrLf & "DefaultSaveQuality=20" & vbCrLf & "StampContent=6" & vbCrLf & "AutoLaunchIImport=true")
         Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(UserKey)
             key.SetValue("AutoLaunchIImport", "not a yes or no")
         End Using
