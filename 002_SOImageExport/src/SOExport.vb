@@ -121,9 +121,9 @@ Public Class SOExport
 
                 Dim b As Boolean = False
                 Dim fileFormat As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Jpeg
-                ' Despite its name, this holds "JPEG" or "TIFF". doClinicalTrial and Peer take the
-                ' TIFF save branch for anything other than "JPEG".
-                Dim isUncompressedTif As String = "JPEG"
+                ' "JPEG" or "TIFF". doClinicalTrial and Peer take the TIFF save branch for anything
+                ' other than "JPEG".
+                Dim imageFormat As String = "JPEG"
                 If theForm.rbJPEG.Checked Then
                     b = Document.ExportImg(aPath)
                 Else
@@ -133,7 +133,7 @@ Public Class SOExport
                     aPath = IO.Path.ChangeExtension(aPath, "Tif")
                     b = Document.ExportImgNoCompTif(aPath)
                     fileFormat = System.Drawing.Imaging.ImageFormat.Tiff
-                    isUncompressedTif = "TIFF"
+                    imageFormat = "TIFF"
                 End If
 
                 If b = True Then
@@ -149,30 +149,30 @@ Public Class SOExport
                             IO.Directory.CreateDirectory(tPath)
                         End If
 
-                        Dim thedir() As String
-                        Dim Rotatedir As String
-                        Dim RotateFile As String
+                        Dim locationParts() As String
+                        Dim storedFolder As String
+                        Dim storedFile As String
 
                         ' The sidecar is looked up next to the stored image, first as the full
                         ' file name plus ".soa" (e.g. "img.bmp.soa"), then with the last four
                         ' characters replaced (e.g. "img.soa"). It is copied beside the temp image
                         ' under the exported stem, e.g. "Desc.soa" for "Desc.jpg".
-                        thedir = Document.AbsLocation.ToString.Split("\")
-                        RotateFile = thedir(thedir.Length - 1)
+                        locationParts = Document.AbsLocation.ToString.Split("\")
+                        storedFile = locationParts(locationParts.Length - 1)
 
-                        Rotatedir = ""
-                        For index As Integer = 0 To thedir.Length - 2
-                            Rotatedir = Rotatedir + thedir(index) + "\"
+                        storedFolder = ""
+                        For index As Integer = 0 To locationParts.Length - 2
+                            storedFolder = storedFolder + locationParts(index) + "\"
                         Next
 
 
                         ' File.Copy does not overwrite, so a same-named file already in the temp
                         ' folder throws, and the caller logs that against this document. The temp
                         ' folder is removed after each patient folder.
-                        If IO.File.Exists(Rotatedir + RotateFile + ".soa") Then
-                            IO.File.Copy(Rotatedir + RotateFile + ".soa", tPath + sPath.Substring(0, sPath.Length - 4) + ".soa")
-                        ElseIf (IO.File.Exists(Rotatedir + RotateFile.Substring(0, RotateFile.Length - 4) + ".soa")) Then
-                            IO.File.Copy(Rotatedir + RotateFile.Substring(0, RotateFile.Length - 4) + ".soa", tPath + sPath.Substring(0, sPath.Length - 4) + ".soa")
+                        If IO.File.Exists(storedFolder + storedFile + ".soa") Then
+                            IO.File.Copy(storedFolder + storedFile + ".soa", tPath + sPath.Substring(0, sPath.Length - 4) + ".soa")
+                        ElseIf (IO.File.Exists(storedFolder + storedFile.Substring(0, storedFile.Length - 4) + ".soa")) Then
+                            IO.File.Copy(storedFolder + storedFile.Substring(0, storedFile.Length - 4) + ".soa", tPath + sPath.Substring(0, sPath.Length - 4) + ".soa")
 
                         End If
 
@@ -184,7 +184,6 @@ Public Class SOExport
 
                         Dim theBMP As System.Drawing.Bitmap = theDoc.Open(Ann)
 
-                        Dim d As String = System.Environment.GetEnvironmentVariable("Temp")
                         ' The rendered bitmap replaces the exported file in the chosen format, so
                         ' any later stamp or peer band is drawn on top of the annotations.
                         Using fs As New IO.FileStream(aPath, IO.FileMode.Create)
@@ -198,7 +197,7 @@ Public Class SOExport
                     ' Peer review draws only the blank band; no ID, SID, name, date or site text
                     ' is added.
                     If PeerRev = True Then
-                        If Peer(aPath, isUncompressedTif) <> 0 Then Throw New ApplicationException("The band could not be blanked.")
+                        If Peer(aPath, imageFormat) <> 0 Then Throw New ApplicationException("The band could not be blanked.")
                     Else
                         ' Every part after the first is prefixed with a space, so the title starts
                         ' with a space when the ID box is unchecked. With every box unchecked the
@@ -224,7 +223,7 @@ Public Class SOExport
                             sPathTitle = sPathTitle + " " + Document.Src_ste_nm
                         End If
                         If sPathTitle <> "" Then
-                            If doClinicalTrial(aPath, isUncompressedTif, sPathTitle) <> 0 Then Throw New ApplicationException("The image could not be stamped.")
+                            If doClinicalTrial(aPath, imageFormat, sPathTitle) <> 0 Then Throw New ApplicationException("The image could not be stamped.")
 
                         End If
                     End If
@@ -289,9 +288,7 @@ Public Class SOExport
         If aPath.Length <= 2 Then
             Return aPath
         Else
-            Dim temp As String = ""
-            temp = aPath.Substring(0, 2) + aPath.Substring(2).Replace("\\", "\")
-            Return temp
+            Return aPath.Substring(0, 2) + aPath.Substring(2).Replace("\\", "\")
         End If
     End Function
     ''' <summary>
@@ -310,9 +307,9 @@ Public Class SOExport
                     thisDoc.Type = Type
                     thisDoc.ID = VisibleID
                     Patient.Documents.Add(thisDoc)
-                    Dim absScriptPath As String = Document.AbsLocation
+                    Dim absLocation As String = Document.AbsLocation
 
-                    absScriptPath = FixDoubleBackslashIssue(absScriptPath)
+                    absLocation = FixDoubleBackslashIssue(absLocation)
 
                     Dim copied As Boolean = False
                     Dim extension As String = ""
@@ -342,13 +339,13 @@ Public Class SOExport
                         End If
                         ' copyFile updates aPath to the name actually written, so the Word step
                         ' and the upload both use the de-duplicated name.
-                        copyFile(absScriptPath, aPath)
+                        copyFile(absLocation, aPath)
                         copied = True
                     End If
                     If copied <> True Then
-                        If absScriptPath.Length > 0 Then
-                            If IO.File.Exists(absScriptPath) Then
-                                Dim fi As New IO.FileInfo(absScriptPath)
+                        If absLocation.Length > 0 Then
+                            If IO.File.Exists(absLocation) Then
+                                Dim fi As New IO.FileInfo(absLocation)
                                 extension = fi.Extension
                                 If Not String.IsNullOrEmpty(extension) Then
                                     If UseId = 1 Then
@@ -356,22 +353,22 @@ Public Class SOExport
                                     Else
                                         aPath = System.IO.Path.Combine(IO.Path.Combine(FullPath, subFolderPath), VisibleID & extension)
                                     End If
-                                    copyFile(absScriptPath, aPath)
+                                    copyFile(absLocation, aPath)
                                     copied = True
                                 End If
                             End If
                         End If
                     End If
                     If copied = False Then
-                        Dim scriptLoc As String = Document.Source
-                        If scriptLoc.Length = 3 Then
-                            extension = "." & scriptLoc
+                        Dim docSource As String = Document.Source
+                        If docSource.Length = 3 Then
+                            extension = "." & docSource
                             If UseId = 1 Then
                                 aPath = FullPath & subFolderPath & "\" & Descript & extension
                             Else
                                 aPath = FullPath & subFolderPath & "\" & VisibleID & extension
                             End If
-                            copyFile(absScriptPath, aPath)
+                            copyFile(absLocation, aPath)
                             copied = True
                         End If
                     End If
@@ -387,7 +384,7 @@ Public Class SOExport
                                 Else
                                     aPath = FullPath & subFolderPath & "\" & VisibleID & "." & extension
                                 End If
-                                copyFile(absScriptPath, aPath)
+                                copyFile(absLocation, aPath)
                                 copied = True
                             End If
                         End If
@@ -400,7 +397,7 @@ Public Class SOExport
                             Else
                                 aPath = FullPath & subFolderPath & "\" & VisibleID & extension
                             End If
-                            copyFile(absScriptPath, aPath)
+                            copyFile(absLocation, aPath)
                             copied = True
                         ElseIf Type = "REPORTPP" Then
                             extension = ".ppt"
@@ -409,7 +406,7 @@ Public Class SOExport
                             Else
                                 aPath = FullPath & subFolderPath & "\" & VisibleID & extension
                             End If
-                            copyFile(absScriptPath, aPath)
+                            copyFile(absLocation, aPath)
                             copied = True
                         End If
                     End If
@@ -474,13 +471,13 @@ Public Class SOExport
         End If
         Dim FullPath As String = ""
         Dim SiteCode As String = ""
-        Dim SubFScreenShot As Boolean = False
-        Dim DateFScreenShot As Boolean = False
+        Dim SubFoldersBySession As Boolean = False
+        Dim SubFoldersByDate As Boolean = False
         If theForm.radNoSub.Checked = False Then
             If theForm.radByDate.Checked = True Then
-                DateFScreenShot = True
+                SubFoldersByDate = True
             ElseIf theForm.radBySess.Checked = True Then
-                SubFScreenShot = True
+                SubFoldersBySession = True
             End If
         End If
         Dim theExportLog As New ExportLog
@@ -578,9 +575,9 @@ Public Class SOExport
                 ' Shown before the document loop so that theForm.aSpecialty is read only after the
                 ' dialog closes. It appears once for each folder.
                 If theForm.radWeb.Checked = True Then
-                    Dim aFony3 As New frmSelSpecialty()
-                    aFony3.Initialize(theForm)
-                    aFony3.ShowDialog()
+                    Dim specialtyForm As New frmSelSpecialty()
+                    specialtyForm.Initialize(theForm)
+                    specialtyForm.ShowDialog()
                 End If
                 Dim thePatient As New ExportLog.Patient
                 thePatient.Name = FolderTitle
@@ -612,11 +609,11 @@ Public Class SOExport
                             System.Windows.Forms.Application.DoEvents()
                             Dim subFolderPath As String = ""
 
-                            If DateFScreenShot = True Then
+                            If SubFoldersByDate = True Then
                                 ' Subfolder names come straight from the document's Createdate or
                                 ' Session, with "\" appended.
                                 subFolderPath = Document.Createdate & "\"
-                            ElseIf SubFScreenShot = True Then
+                            ElseIf SubFoldersBySession = True Then
                                 subFolderPath = Document.Session & "\"
                             End If
                             ' Both methods get the same log entry, and each filters by type.
@@ -660,7 +657,7 @@ Public Class SOExport
                 ' segment. It uses SiteCode as last set by the export methods, which stays "" if
                 ' none set it.
                 If theForm.radWeb.Checked = True Then
-                    Dim afunForm As New frmFileShare
+                    Dim shareForm As New frmFileShare
                     Dim theWFolder As String
                     If theForm.aSpecialty = "" Then
                         If PeerRev Then
@@ -677,8 +674,8 @@ Public Class SOExport
                             theWFolder = "\" + theForm.aSpecialty + "\" + Folder.Src_ste_nm + " (" + SiteCode + ")" + "\" + FolderTitle + " (" + Folder.Visible_id + ")" + "\"
                         End If
                     End If
-                    afunForm.initialize(theForm.UserName, theForm.Password, theWFolder)
-                    afunForm.Show()
+                    shareForm.initialize(theForm.UserName, theForm.Password, theWFolder)
+                    shareForm.Show()
                 End If
 
 
@@ -817,28 +814,28 @@ Public Class SOExport
     ''' </summary>
     Private Sub UploadLargeFile(ByRef theForm As frmOption, ByVal LocalFile As String, ByVal FAPath As String)
         Dim aAppendChunkResult As New FAWS.AppendChunkResult
-        Dim LctlFileStream As New System.IO.FileStream(LocalFile, IO.FileMode.Open, IO.FileAccess.Read)
+        Dim LocalFileStream As New System.IO.FileStream(LocalFile, IO.FileMode.Open, IO.FileAccess.Read)
         Dim DataBuffer(20000000) As Byte
         Dim ByteCount As Integer
-        ByteCount = LctlFileStream.Read(DataBuffer, 0, DataBuffer.Length)
+        ByteCount = LocalFileStream.Read(DataBuffer, 0, DataBuffer.Length)
         Dim LastChunkFlag As Boolean = False
         Dim TotalSize As Integer = 0
         Dim BytesTransComplete As Integer = 0
         Do While ByteCount > 0
             BytesTransComplete = BytesTransComplete + ByteCount
-            If BytesTransComplete >= LctlFileStream.Length Then
+            If BytesTransComplete >= LocalFileStream.Length Then
                 LastChunkFlag = True
             End If
             aAppendChunkResult = FAWAPI.AppendChunk(theForm.Token, FAPath, DataBuffer, TotalSize, ByteCount, LastChunkFlag)
             TotalSize = TotalSize + ByteCount
             If aAppendChunkResult.ChunkAppended = False Or aAppendChunkResult.ErrorMessage <> "" Then
                 MsgBox(aAppendChunkResult.ErrorMessage)
-                LctlFileStream.Close()
+                LocalFileStream.Close()
                 Exit Sub
             End If
-            ByteCount = LctlFileStream.Read(DataBuffer, 0, DataBuffer.Length)
+            ByteCount = LocalFileStream.Read(DataBuffer, 0, DataBuffer.Length)
         Loop
-        LctlFileStream.Close()
+        LocalFileStream.Close()
     End Sub
     Public Sub UploadFile(ByRef theForm As frmOption, ByVal LocalFile As String, ByVal FAPath As String)
         Dim LocalFileStruct As System.IO.FileInfo
@@ -888,7 +885,7 @@ Public Class SOExport
 
             LRasterIO.Load(TheRaster, ImgPath, 0, 0, 1)
 
-            TheRaster.SetRgnRect(0, 0, TheRaster.BitmapWidth, 20, CType(1, LTRASTERLib.RgnCombineModeConstants))
+            TheRaster.SetRgnRect(0, 0, TheRaster.BitmapWidth, 20, LTRASTERLib.RgnCombineModeConstants.L_RGN_SET)
             RasterProc.Fill(TheRaster, RGB(192, 192, 192))
             TheRaster.FreeRgn()
 
@@ -919,7 +916,7 @@ Public Class SOExport
 
             'save 
             If imageFormat = "JPEG" Then
-                LRasterIO.Save(TheRaster, ImgPath, CType(10, LTRASTERIOLib.RasterFileConstants), 24, CType(20, LTRASTERIOLib.QFactorConstants), 0)
+                LRasterIO.Save(TheRaster, ImgPath, LTRASTERIOLib.RasterFileConstants.FILE_JPEG, 24, CType(20, LTRASTERIOLib.QFactorConstants), 0)
             Else
                 LRasterIO.Save(TheRaster, ImgPath, CType(3, LTRASTERIOLib.RasterFileConstants), 24, CType(2, LTRASTERIOLib.QFactorConstants), 0)
             End If
@@ -945,11 +942,11 @@ Public Class SOExport
 
             LRasterIO.Load(TheRaster, ImgPath, 0, 0, 1)
 
-            TheRaster.SetRgnRect(0, 0, TheRaster.BitmapWidth, 20, CType(1, LTRASTERLib.RgnCombineModeConstants))
+            TheRaster.SetRgnRect(0, 0, TheRaster.BitmapWidth, 20, LTRASTERLib.RgnCombineModeConstants.L_RGN_SET)
             RasterProc.Fill(TheRaster, RGB(192, 192, 192))
 
             If imageFormat = "JPEG" Then
-                LRasterIO.Save(TheRaster, ImgPath, CType(10, LTRASTERIOLib.RasterFileConstants), 24, CType(20, LTRASTERIOLib.QFactorConstants), 0)
+                LRasterIO.Save(TheRaster, ImgPath, LTRASTERIOLib.RasterFileConstants.FILE_JPEG, 24, CType(20, LTRASTERIOLib.QFactorConstants), 0)
             Else
                 LRasterIO.Save(TheRaster, ImgPath, CType(3, LTRASTERIOLib.RasterFileConstants), 24, CType(2, LTRASTERIOLib.QFactorConstants), 0)
             End If
@@ -988,7 +985,7 @@ Public Class SOExport
                 AnnTool1.OpenFile(AnnotationPath)
                 AnnTool1.SOLTAnn.AnnRealize(False)
                 fPr.changeViewForceRepaint()
-                LRasterIO.Save(fPr.LEADRasterView.Raster, TargetPath, CType(10, LTRASTERIOLib.RasterFileConstants), 24, CType(20, LTRASTERIOLib.QFactorConstants), 0)
+                LRasterIO.Save(fPr.LEADRasterView.Raster, TargetPath, LTRASTERIOLib.RasterFileConstants.FILE_JPEG, 24, CType(20, LTRASTERIOLib.QFactorConstants), 0)
                 AnnTool1.Dis()
                 Return 0
             Catch ex As Exception
